@@ -1,5 +1,5 @@
 <%@ Page Language="VB" MasterPageFile="~/IP/IPHome.master" Debug="true" AutoEventWireup="false"
-    CodeFile="IPHome.aspx.vb" Inherits="IP_IPHome" ValidateRequest="true" %>
+    CodeBehind="IPHome.aspx.vb" Inherits="IP_IPHome" ValidateRequest="true" %>
 
 <%@ Register TagPrefix="uc1" TagName="Alerts" Src="../UIComponents/Alerts.ascx" %>
 <%@ Register TagPrefix="ToolBar" TagName="ToolBar" Src="../UIComponents/ToolBar.ascx" %>

@@ -3,7 +3,7 @@ Imports System.Web
 Imports System.Web.HttpContext
 Imports System.web.UI
 
-Partial Class IP_IPHome
+Partial Public Class IP_IPHome
     Inherits System.Web.UI.Page
 
     Dim objGenFun As New GenFunction
